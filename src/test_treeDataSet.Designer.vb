@@ -578,3 +578,153 @@ Public Class test_treeDataSet
         End Property
     End Class
 End Class
+
+Namespace test_treeDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Partial Public Class TreeTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _adapter As Global.System.Data.Odbc.OdbcDataAdapter
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private ReadOnly Property Adapter() As Global.System.Data.Odbc.OdbcDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitAdapter()
+            Dim connection As Global.System.Data.Odbc.OdbcConnection = New Global.System.Data.Odbc.OdbcConnection(Global.WindowsApplication64.My.MySettings.Default.test_treeConnectionString)
+            Me._adapter = New Global.System.Data.Odbc.OdbcDataAdapter("SELECT NodeText, ParentNodeText FROM Tree", connection)
+            Me._adapter.InsertCommand = New Global.System.Data.Odbc.OdbcCommand("INSERT INTO Tree (NodeText, ParentNodeText) VALUES (?, ?)", connection)
+            Me._adapter.InsertCommand.Parameters.Add("NodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "NodeText")
+            Me._adapter.InsertCommand.Parameters.Add("ParentNodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "ParentNodeText")
+            Me._adapter.UpdateCommand = New Global.System.Data.Odbc.OdbcCommand("UPDATE Tree SET NodeText = ?, ParentNodeText = ? WHERE NodeText = ?", connection)
+            Me._adapter.UpdateCommand.Parameters.Add("NodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "NodeText")
+            Me._adapter.UpdateCommand.Parameters.Add("ParentNodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "ParentNodeText")
+            Me._adapter.UpdateCommand.Parameters.Add("Original_NodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "NodeText").SourceVersion = Global.System.Data.DataRowVersion.Original
+            Me._adapter.DeleteCommand = New Global.System.Data.Odbc.OdbcCommand("DELETE FROM Tree WHERE NodeText = ?", connection)
+            Me._adapter.DeleteCommand.Parameters.Add("Original_NodeText", Global.System.Data.Odbc.OdbcType.VarChar, 255, "NodeText").SourceVersion = Global.System.Data.DataRowVersion.Original
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As test_treeDataSet.TreeDataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Return Me.Adapter.Fill(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Overridable Function Insert(ByVal NodeText As String, ByVal ParentNodeText As String) As Integer
+            Me.Adapter.InsertCommand.Parameters(0).Value = NodeText
+            Me.Adapter.InsertCommand.Parameters(1).Value = ParentNodeText
+            Me.Adapter.InsertCommand.Connection.Open
+            Try 
+                Return Me.Adapter.InsertCommand.ExecuteNonQuery
+            Finally
+                Me.Adapter.InsertCommand.Connection.Close
+            End Try
+        End Function
+    End Class
+    
+    '''<summary>
+    '''TableAdapterManager is used to coordinate TableAdapters in the dataset to enable Hierarchical Update scenarios
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapterManager")>  _
+    Partial Public Class TableAdapterManager
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _updateOrder As UpdateOrderOption
+        
+        Private _treeTableAdapter As TreeTableAdapter
+        
+        Private _backupDataSetBeforeUpdate As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property UpdateOrder() As UpdateOrderOption
+            Get
+                Return Me._updateOrder
+            End Get
+            Set
+                Me._updateOrder = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property TreeTableAdapter() As TreeTableAdapter
+            Get
+                Return Me._treeTableAdapter
+            End Get
+            Set
+                Me._treeTableAdapter = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property BackupDataSetBeforeUpdate() As Boolean
+            Get
+                Return Me._backupDataSetBeforeUpdate
+            End Get
+            Set
+                Me._backupDataSetBeforeUpdate = value
+            End Set
+        End Property
+        
+        '''<summary>
+        '''Update all changes to the dataset: inserted rows first, then updated rows, then deleted rows.
+        '''</summary>
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function UpdateAll(ByVal dataSet As Global.WindowsApplication64.test_treeDataSet) As Integer
+            Dim result As Integer = 0
+            Dim state As Global.System.Data.DataViewRowState
+            For Each state In New Global.System.Data.DataViewRowState() {Global.System.Data.DataViewRowState.Added, Global.System.Data.DataViewRowState.ModifiedCurrent, Global.System.Data.DataViewRowState.Deleted}
+                result = (result + Me._treeTableAdapter.Update(dataSet.Tree.Select(Nothing, Nothing, state)))
+            Next
+            Return result
+        End Function
+        
+        '''<summary>
+        '''Update Order Option
+        '''</summary>
+        Public Enum UpdateOrderOption
+            
+            InsertUpdateDelete = 0
+        End Enum
+    End Class
+End Namespace

@@ -47,7 +47,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=""|DataDirectory|\test tree.accdb""")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Driver=SQLite3;Database=test tree.db")>  _
         Public ReadOnly Property test_treeConnectionString() As String
             Get
                 Return CType(Me("test_treeConnectionString"),String)
