@@ -34,9 +34,11 @@ Public Class Form1
         TreeView1.Nodes.Clear()
         F = New IO.StreamReader(OpenFileDialog1.FileName)
 
-        LoadTree(TreeView1.Nodes, F)
-
-        F.Close()
+        Try
+            LoadTree(TreeView1.Nodes, F)
+        Finally
+            F.Close()
+        End Try
     End Sub
     Sub LoadTree(ByVal ND As TreeNodeCollection, ByVal F As IO.StreamReader)
         Dim k, n As Integer
@@ -68,6 +70,13 @@ Public Class Form1
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim R As DataRow
+        ' The saved tree replaces the stored one, so the stored rows are deleted first.
+        TreeTableAdapter.Fill(Test_treeDataSet.Tree)
+        For Each R In Test_treeDataSet.Tree.Select()
+            R.Delete()
+        Next
+        TableAdapterManager.UpdateAll(Test_treeDataSet)
         ' Root nodes are stored with an empty parent text, which is what LoadTreeFromDB starts
         ' from.
         SaveTreeToDB("", TreeView1.Nodes)

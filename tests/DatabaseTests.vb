@@ -42,8 +42,17 @@ Public Class DatabaseTests
             F.Show()
             F.TreeView1.Nodes.Add("A").Nodes.Add("B")
             F.Button4.PerformClick()
+            Assert.Equal(New String() {"A<", "B<A"}, Rows())
+            ' Saving again replaces the stored tree.
+            F.TreeView1.Nodes(0).Nodes(0).Remove()
+            F.TreeView1.Nodes(0).Nodes.Add("C")
+            F.Button4.PerformClick()
+            Assert.Equal(New String() {"A<", "C<A"}, Rows())
+            ' A name that differs only in case is refused, as the data set's key refuses it on loading.
+            F.TreeView1.Nodes(0).Nodes.Add("c")
+            Assert.Throws(Of Odbc.OdbcException)(Sub() F.Button4.PerformClick())
+            Assert.Equal(New String() {"A<", "C<A"}, Rows())
         End Using
-        Assert.Equal(New String() {"A<", "B<A"}, Rows())
     End Sub
 
     <Fact>
